@@ -6,7 +6,7 @@ Public Class HL7FormattedTextParser
         stringToEncode = stringToEncode.Replace("\", "\E\")
         ' Two-character line endings are replaced before single CR or LF, so "x" CR LF "y" becomes
         ' "x\.br\y" rather than two breaks.
-        stringToEncode = stringToEncode.Replace(Environment.NewLine, "\.br\")
+        stringToEncode = stringToEncode.Replace(vbCrLf, "\.br\")
         stringToEncode = stringToEncode.Replace(vbLf & vbCr, "\.br\")
         stringToEncode = stringToEncode.Replace(vbCrLf, "\.br\")
         stringToEncode = stringToEncode.Replace(vbLf, "\.br\")

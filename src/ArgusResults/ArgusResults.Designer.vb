@@ -7,6 +7,27 @@ Namespace ArgusResults
  System.SerializableAttribute(),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
  System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true),  _
+ System.Xml.Serialization.XmlRootAttribute([Namespace]:="", IsNullable:=false)>  _
+Public Class services
+    
+    Private serviceField() As servicesService
+    
+    <System.Xml.Serialization.XmlElementAttribute("service")>  _
+    Public Property service() As servicesService()
+        Get
+            Return Me.serviceField
+        End Get
+        Set
+            Me.serviceField = value
+        End Set
+    End Property
+End Class
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "4.6.1055.0"),  _
+ System.SerializableAttribute(),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
  System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true)>  _
 Public Class servicesService
     
@@ -130,6 +151,30 @@ Public Class servicesServicePractitioner
             Me.practitioneridentifiersField = value
         End Set
     End Property
+End Class
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "4.6.1055.0"),  _
+ System.SerializableAttribute(),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true)>  _
+Public Class servicesServiceAddress
+End Class
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "4.6.1055.0"),  _
+ System.SerializableAttribute(),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true)>  _
+Public Class servicesServiceServiceidentifier
+End Class
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "4.6.1055.0"),  _
+ System.SerializableAttribute(),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true)>  _
+Public Class servicesServicePractitionerPractitioneridentifier
 End Class
 End Namespace
 
