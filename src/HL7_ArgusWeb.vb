@@ -164,7 +164,7 @@ Public Class HL7_ArgusWeb
     ''' Returns "OK", "error", or a not-capable message; capability is checked first so nothing is
     ''' queued for a recipient that cannot receive.
     ''' </summary>
-    Public Function SendWrappedMessage(ByVal SenderName As String, SenderEmail As String, SubjectLine As String, ByVal Client As vellaLix.Data.Client, ByVal Reference As String, ByVal DocumentTitle As String, ByVal ReportDate As String, ByVal recipientAddressBookID As String, ByVal RecipientNames As String, ByVal AttachmentFilePaths As String) As String
+    Public Function SendWrappedMessage(ByVal SenderName As String, SenderEmail As String, SubjectLine As String, ByVal Client As myPractice.Data.Client, ByVal Reference As String, ByVal DocumentTitle As String, ByVal ReportDate As String, ByVal recipientAddressBookID As String, ByVal RecipientNames As String, ByVal AttachmentFilePaths As String) As String
         If Not Me.CheckServiceCapable(recipientAddressBookID) Then
             Return "Referrer (" & RecipientNames & ", ArgusID: " & recipientAddressBookID & ") is not capable for Argus Services"
         End If

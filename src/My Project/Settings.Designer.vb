@@ -42,5 +42,27 @@ Namespace My
                 Return CType(Me("LORRORIA_com_ralmerix_mpargus_ArgusWebServiceAPIService"), String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("AUS")>
+        Public ReadOnly Property Country() As String
+            Get
+                Return CType(Me("Country"), String)
+            End Get
+        End Property
     End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>
+        Friend ReadOnly Property Settings() As Global.LORRORIA.My.MySettings
+            Get
+                Return Global.LORRORIA.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
