@@ -137,9 +137,8 @@ Public Class HL7_ArgusWeb
     End Function
 
     Public Function SearchByHPII(ByVal searchTerm As String) As String
-        ' Unlike the other searches, the term goes in the last-name slot and the flag before the
-        ' count is False.
-        Return ArgWeb.listAddresses(sessionID, "", "", False, "", searchTerm, "", "", False, "", "HPI-I", "", "", False, 100, 0, "")
+        ' Unlike the other searches, the flag before the count is False.
+        Return ArgWeb.listAddresses(sessionID, "", "", False, "", "", "", "", False, "", "HPI-I", searchTerm, "", False, 100, 0, "")
     End Function
 
     Public Function SearchByHSDID(ByVal searchTerm As String) As String
@@ -223,9 +222,7 @@ Public Class HL7_ArgusWeb
 
     Public Function GetAddress(ByVal ArgusAddressID As String) As String
 
-        ArgWeb.getAddress(sessionID, ArgusAddressID, "service_e_capable", "")
-
-        Return AddFldList
+        Return ArgWeb.getAddress(sessionID, ArgusAddressID, "service_e_capable", "")
     End Function
 
     ''' <summary>
