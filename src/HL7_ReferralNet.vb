@@ -83,8 +83,8 @@ Public Class HL7_ReferralNet
                         .SetFieldValue("myPractice", hl7Segment, 3, 1)
                         .SetFieldValue(FromLocation, hl7Segment, 4, 1)
                         .SetFieldValue("GUID", hl7Segment, 4, 3)
-                        .SetFieldValue(ReceivingApp, 5, 1, 1)
-                        .SetFieldValue(recipient.ReferrerSuburb, 5, 2, 1)
+                        .SetFieldValue(ReceivingApp, hl7Segment, 5, 1)
+                        .SetFieldValue(recipient.ReferrerSuburb, hl7Segment, 5, 2)
                         ' Only MSH-7 carries the zone suffix. RF1-7 and OBR-7 use
                         ' MessageDateTimeNoZone.
                         .SetFieldValue(MessageDateTime, hl7Segment, 7, 1)
