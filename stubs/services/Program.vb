@@ -49,7 +49,8 @@ Public Module Program
 
     Public Sub Main()
         Serve(Setting("ArgusPort"), AddressOf ArgusStandIn.Handle)
-        Console.WriteLine("Stand-ins listening on 127.0.0.1: Argus {0}", Setting("ArgusPort"))
+        Serve(Setting("ReferralNetPort"), AddressOf ReferralNetStandIn.Handle)
+        Console.WriteLine("Stand-ins listening on 127.0.0.1: Argus {0}, ReferralNet {1}", Setting("ArgusPort"), Setting("ReferralNetPort"))
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
     End Sub
 
