@@ -50,7 +50,8 @@ Public Module Program
     Public Sub Main()
         Serve(Setting("ArgusPort"), AddressOf ArgusStandIn.Handle)
         Serve(Setting("ReferralNetPort"), AddressOf ReferralNetStandIn.Handle)
-        Console.WriteLine("Stand-ins listening on 127.0.0.1: Argus {0}, ReferralNet {1}", Setting("ArgusPort"), Setting("ReferralNetPort"))
+        Serve(Setting("ProviderDirectoryPort"), AddressOf ProviderDirectoryStandIn.Handle)
+        Console.WriteLine("Stand-ins listening on 127.0.0.1: Argus {0}, ReferralNet {1}, provider directory {2}", Setting("ArgusPort"), Setting("ReferralNetPort"), Setting("ProviderDirectoryPort"))
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
     End Sub
 
