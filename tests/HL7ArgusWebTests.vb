@@ -9,14 +9,13 @@ Public Class HL7ArgusWebTests
         Dim argus As New HL7_ArgusWeb
         Dim retVal As String = Nothing
         Assert.True(argus.Init("practice", "argus-secret", ArgusUrl, retVal), retVal)
+        Assert.Matches("^[0-9a-f]{32}$", retVal)
         Return argus
     End Function
 
     <Fact>
     Public Sub InitOpensASessionWithTheRightPassword()
-        Dim retVal As String = Nothing
-        Assert.True(New HL7_ArgusWeb().Init("practice", "argus-secret", ArgusUrl, retVal))
-        Assert.Matches("^[0-9a-f]{32}$", retVal)
+        OpenSession()
     End Sub
 
     <Fact>
