@@ -73,11 +73,8 @@ Namespace DevExpress.Xpo
         End Sub
 
         Public Function GetObjectByKey(Of T)(key As Object) As T
-            For Each candidate As T In Store.Objects.OfType(Of T)()
-                Dim keyProperty = GetType(T).GetProperties().First(Function(p) p.IsDefined(GetType(KeyAttribute), True))
-                If Equals(keyProperty.GetValue(candidate), key) Then Return candidate
-            Next
-            Return Nothing
+            Dim keyProperty = GetType(T).GetProperties().First(Function(p) p.IsDefined(GetType(KeyAttribute), True))
+            Return Store.Objects.OfType(Of T)().FirstOrDefault(Function(candidate) Equals(keyProperty.GetValue(candidate), key))
         End Function
 
     End Class
