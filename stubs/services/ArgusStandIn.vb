@@ -12,6 +12,13 @@ Public Module ArgusStandIn
     Private ReadOnly Soap As XNamespace = "http://schemas.xmlsoap.org/soap/envelope/"
     Private ReadOnly Api As XNamespace = "http://ArgusWebServiceAPI/"
 
+    ''' <summary>The fields of an address (a practitioner at a service), each read from the directory.</summary>
+    Private ReadOnly AddressFields As New Dictionary(Of String, Func(Of XElement, String)) From {
+        {"service_sitename", Function(p) p.Parent.@sitename}, {"service_servicename", Function(p) p.Parent.@servicename},
+        {"service_foreign_key", Function(p) p.Parent.@key}, {"service_e_capable", Function(p) p.Parent.@e_capable},
+        {"hsdid", Function(p) p.Parent.@hsdid}, {"prac_givenname", Function(p) p.@givenname}, {"prac_sn", Function(p) p.@sn},
+        {"prac_foreign_key", Function(p) p.@key}}
+
     Public Sub Handle(context As HttpListenerContext)
         Dim request As XElement = XDocument.Load(context.Request.InputStream).Root.Element(Soap + "Body").Elements().First()
         Dim args As New Dictionary(Of String, String)
@@ -46,7 +53,7 @@ Public Module ArgusStandIn
             Case "listAddresses" : Return ListAddresses(args)
             Case "getAddress" : Return GetAddressField(args("addressID"), args("fields"))
             Case "getAddressFieldList"
-                Return New XElement("fields", {"service_sitename", "service_servicename", "service_foreign_key", "service_e_capable", "hsdid", "prac_givenname", "prac_sn", "prac_foreign_key"}.Select(Function(f) New XElement("field", f)))
+                Return New XElement("fields", AddressFields.Keys.Select(Function(f) New XElement("field", f)))
             Case "getExternalLookupTypesList"
                 Return New XElement("lookuptypes", LookupTypes.Select(Function(t) New XElement("lookuptype", t)))
             Case "getExternalAddressLookupList"
@@ -96,13 +103,8 @@ Public Module ArgusStandIn
     Private Function GetAddressField(addressID As String, field As String) As XElement
         Dim practitioner As XElement = FindPractitioner(addressID)
         If practitioner Is Nothing Then Return Failure("Unknown address " & addressID)
-        Dim values As New Dictionary(Of String, String) From {
-            {"service_sitename", practitioner.Parent.@sitename}, {"service_servicename", practitioner.Parent.@servicename},
-            {"service_foreign_key", practitioner.Parent.@key}, {"service_e_capable", practitioner.Parent.@e_capable},
-            {"hsdid", practitioner.Parent.@hsdid}, {"prac_givenname", practitioner.@givenname}, {"prac_sn", practitioner.@sn},
-            {"prac_foreign_key", practitioner.@key}}
-        If Not values.ContainsKey(field) Then Return Failure("Unknown field " & field)
-        Return New XElement("services", values(field))
+        If Not AddressFields.ContainsKey(field) Then Return Failure("Unknown field " & field)
+        Return New XElement("services", AddressFields(field)(practitioner))
     End Function
 
     Private Function QueueDocument(args As Dictionary(Of String, String), documents As List(Of Byte())) As XElement
