@@ -65,7 +65,7 @@ Public Class HL7_ArgusWeb
     Public Property ExtAddressLookupTypeList As String
 
     Public Function GetAllAddresses() As String
-        Return ArgWeb.listAddresses(sessionID, "", "", False, "", "Doe", "Jane", "", False, "", "", "", "", True, 1000, 0, "")
+        Return ArgWeb.listAddresses(sessionID, "", "", False, "", "", "", "", False, "", "", "", "", True, 1000, 0, "")
     End Function
 
     ''' <summary>

@@ -66,9 +66,11 @@ Public Class HL7_MedicalObjects
                             If Not IsNothing(addressPostcode) AndAlso Not IsDBNull(addressPostcode.Suburb) Then
                                 Town_City = addressPostcode.Suburb
                                 State = addressPostcode.StateRegion.StateRegion
+                                Postcode = addressPostcode.Postcode
                             Else
                                 Town_City = String.Empty
                                 State = String.Empty
+                                Postcode = String.Empty
                             End If
                         End If
                     End If
@@ -399,10 +401,12 @@ Public Class HL7_MedicalObjects
             ' cases reach the Catch.
             Dim response As HttpWebResponse = request.GetResponse()
             Dim responseString As String = ReadResponse(response)
-            ' A reply containing "ERROR:" is not parsed, so MOSearchResult is only replaced by a
-            ' successful lookup.
+            ' A reply containing "ERROR:" is not parsed but returned as an error, so MOSearchResult
+            ' is only replaced by a successful lookup.
             If Not responseString.Contains("ERROR:") Then
                 MOSearchResult = JsonConvert.DeserializeObject(Of MOSearchResult)(responseString) ' Get the JSON and deserialize it into a VB object
+            Else
+                Return "Error: " & responseString
             End If
         Catch ex As Exception
             Return "Error: " & ex.Message

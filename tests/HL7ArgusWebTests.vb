@@ -61,8 +61,9 @@ Public Class HL7ArgusWebTests
         Assert.Contains("<field>service_e_capable</field>", argus.GetAddressFieldList())
         Assert.Equal(argus.AddFldList, argus.GetAddressFieldList())
         Dim all As String = argus.GetAllAddresses()
-        Assert.Contains("<prac_givenname>Jane</prac_givenname>", all)
-        Assert.DoesNotContain("Lee", all)
+        For Each givenName As String In {"Jane", "Omar", "Lee"}
+            Assert.Contains("<prac_givenname>" & givenName & "</prac_givenname>", all)
+        Next
         Assert.Equal("<lookuptypes><lookuptype>Argus_email</lookuptype><lookuptype>Argus Provider Id</lookuptype><lookuptype>HPI-I</lookuptype></lookuptypes>", argus.GetExternalLookupTypesList())
         Assert.Contains("<lookup addressid=""12-346"">8003611566712364</lookup>", argus.GetExternalAddressLookupList("HPI-I"))
         Assert.Contains("<error>", argus.GetExternalAddressLookupList("Fax"))

@@ -12,12 +12,12 @@ Public Class ProviderDirectoryTests
     End Sub
 
     <Fact>
-    Public Sub SearchByIDFindsOneProviderAndAMissKeepsIt()
+    Public Sub SearchByIDFindsOneProviderAndAMissIsAnErrorThatKeepsIt()
         Dim directory As New HL7_MedicalObjects("127.0.0.1", Port)
         Assert.Equal("OK", directory.SearchByID("CD555000111"))
         Dim found As MOSearchResult = directory.MOSearchResult
         Assert.Equal("O'Brien", found.Providers.Single().FamilyName)
-        Assert.Equal("OK", directory.SearchByName("Nobody"))
+        Assert.StartsWith("Error: ", directory.SearchByName("Nobody"))
         Assert.Same(found, directory.MOSearchResult)
     End Sub
 

@@ -122,6 +122,7 @@ Namespace Global.myPractice.Data
         End Sub
 
         <Key> Public Property PostcodeGUID As Guid
+        Public Property Postcode As String
         Public Property Suburb As String
         Public Property StateRegion As StateRegion
     End Class
