@@ -74,6 +74,8 @@ Public Class HL7_ReferralNet
                     End With
 
                     Dim MessageId As String = "RFN_" & Guid.NewGuid.ToString
+                    ' The letter as given, attached below beside the HL7 text that carries it encoded.
+                    Dim letter As String = rtfDoc
                     With hl7Message
 
                         Dim hl7Segment As Object = .MSHObject
@@ -109,9 +111,9 @@ Public Class HL7_ReferralNet
                         .SetFieldValue("GRF", RF1, 3, 1)
                         .SetFieldValue("General Referral", RF1, 3, 2)
                         .SetFieldValue("HL70281", RF1, 3, 3)
-                        .SetFieldValue("LET", RF1, 3, 1)
-                        .SetFieldValue("LETTER", RF1, 3, 2)
-                        .SetFieldValue("HL70282", RF1, 3, 3)
+                        .SetFieldValue("LET", RF1, 4, 1)
+                        .SetFieldValue("LETTER", RF1, 4, 2)
+                        .SetFieldValue("HL70282", RF1, 4, 3)
                         .SetFieldValue(MessageDateTimeNoZone, RF1, 7, 1)
 
 
@@ -208,7 +210,7 @@ Public Class HL7_ReferralNet
                     ' letter, tagged as the body.
                     Dim doc1 As New DocumentWrapper("text/hl7", fName, True, "urn:refnet:patient", System.Text.Encoding.UTF8.GetBytes(sHL7))
                     listOfDocuments.Add(doc1)
-                    Dim doc2 As New DocumentWrapper("text/rtf", rtfName, True, "urn:refnet:body", System.Text.Encoding.UTF8.GetBytes(rtfDoc))
+                    Dim doc2 As New DocumentWrapper("text/rtf", rtfName, True, "urn:refnet:body", System.Text.Encoding.UTF8.GetBytes(letter))
                     listOfDocuments.Add(doc2)
                     ReturnValue = oRNNet.sendMessage(referralNetUserID, referralNetUserPassword, recipient.ReferralNetUserID, "urn:refnet:legacy-referral", listOfDocuments)
 
@@ -260,17 +262,19 @@ Public Class HL7_ReferralNet
                         If IsDBNull(addressItem.AddressLine1) Then AddressLine1 = "" Else AddressLine1 = addressItem.AddressLine1
                         If IsDBNull(addressItem.AddressLine2) Then AddressLine2 = "" Else AddressLine2 = addressItem.AddressLine2
 
-                        ' Without a Postcode object, Town_City and State keep their earlier
-                        ' values. Left as Nothing, they are skipped by the String.IsNullOrEmpty
-                        ' checks in the PID segment.
+                        ' Without a Postcode object, Town_City, State and Postcode keep their
+                        ' earlier values. Left as Nothing, they are skipped by the
+                        ' String.IsNullOrEmpty checks in the PID segment.
                         If Not IsNothing(addressItem.Postcode) Then
                             Dim thePostcode As myPractice.Data.Postcode = addressItem.Postcode
                             If Not IsNothing(thePostcode) AndAlso Not IsDBNull(thePostcode.Suburb) Then
                                 Town_City = thePostcode.Suburb
                                 State = thePostcode.StateRegion.StateRegion
+                                Postcode = thePostcode.Postcode
                             Else
                                 Town_City = String.Empty
                                 State = String.Empty
+                                Postcode = String.Empty
                             End If
                         End If
                     End If

@@ -542,7 +542,7 @@ Public Class rnSearchException
     Inherits Exception
 
     Public Sub New(ByVal Errmsg As String)
-
+        MyBase.New(Errmsg)
     End Sub
 
 End Class

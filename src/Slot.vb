@@ -9,10 +9,10 @@ Public Class Slot
     End Sub
 
     ''' <summary>
-    ''' Shows the wrapped slot's name. An instance built without a slot has no name to show.
+    ''' Shows the wrapped slot's name. An instance built without a slot shows an empty name.
     ''' </summary>
     Public Overrides Function ToString() As String
-        Return slot.name
+        Return If(slot Is Nothing, String.Empty, slot.name)
     End Function
 
 End Class

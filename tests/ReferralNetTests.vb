@@ -21,6 +21,18 @@ Public Class ReferralNetTests
     End Sub
 
     <Fact>
+    Public Sub AnEmailAddressIsWrittenAsItIs()
+        Dim written As New IO.StringWriter
+        Call New Xml.Serialization.XmlSerializer(GetType(ReferralNetWS.RecipientType)).Serialize(written, New ReferralNetWS.RecipientType With {.EmailAddress = "alice.smith@harbour.example"})
+        Assert.Equal("alice.smith@harbour.example", XDocument.Parse(written.ToString()).Descendants().Single(Function(e) e.Name.LocalName = "EmailAddress").Value)
+    End Sub
+
+    <Fact>
+    Public Sub ASlotBuiltWithoutASlotShowsAnEmptyName()
+        Assert.Equal("", New Slot().ToString())
+    End Sub
+
+    <Fact>
     Public Sub SearchWithoutMatchesGivesNothing()
         Assert.Null(New HL7_ReferralNet().Search("user", "password", SenderThumbprint, "smith eastwood"))
     End Sub

@@ -147,15 +147,12 @@ Namespace ReferralNetWS
         End Property
         
         '''<remarks/>
-        <System.Xml.Serialization.XmlElementAttribute(DataType:="NMTOKEN", Order:=3)>  _
+        <System.Xml.Serialization.XmlElementAttribute(Order:=3)>  _
         Public Property EmailAddress() As String
             Get
                 Return Me.emailAddressField
             End Get
             Set
-                ' The element is typed as xs:NMTOKEN, so the serializer checks the string against
-                ' NMTOKEN rules when writing. An empty string or one containing spaces makes
-                ' serialization throw, while Nothing simply leaves the element out.
                 Me.emailAddressField = value
                 Me.RaisePropertyChanged("EmailAddress")
             End Set
