@@ -22,9 +22,9 @@ Partial Class HL7Viewer
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-Me.Button1 = New System.Windows.Forms.Button()
-Me.Button2 = New System.Windows.Forms.Button()
-Me.SuspendLayout()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Button2 = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
         '
         'Button1
         '
@@ -55,7 +55,7 @@ Me.SuspendLayout()
         Me.Text = "HL7Viewer"
         Me.ResumeLayout(False)
 
-End Sub
-Friend WithEvents Button1 As System.Windows.Forms.Button
-Friend WithEvents Button2 As System.Windows.Forms.Button
+    End Sub
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
 End Class

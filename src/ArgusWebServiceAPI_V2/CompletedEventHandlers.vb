@@ -14,7 +14,7 @@ Namespace ArgusWebServiceAPI_V2
     ''' type from this same namespace. The LORRORIA namespace declares delegates with many of the same
     ''' names. They are separate types, so an instance of one cannot be assigned where the other is
     ''' expected, and a file importing both namespaces must qualify these names. Updating the web
-    ''' reference rewrites this Reference.vb, so hand edits here do not last.
+    ''' reference rewrites this file, so hand edits here do not last.
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.1055.0")>  _
     Public Delegate Sub initialiseCompletedEventHandler(ByVal sender As Object, ByVal e As initialiseCompletedEventArgs)
