@@ -192,7 +192,7 @@ Public Class HL7_ArgusWeb
             Dim xmlDs As New Xml.Serialization.XmlSerializer(GetType(ArgusResults.message), New XmlRootAttribute("message"))
             ' Deserialize throws if the reply is not a message document, so a malformed reply
             ' raises an exception instead of returning "OK".
-            Dim myArgusObject As ArgusResults.message = DirectCast(xmlDs.Deserialize(sReader), ArgusResults.message)
+            xmlDs.Deserialize(sReader)
             Return "OK"
         End If
 
@@ -206,8 +206,8 @@ Public Class HL7_ArgusWeb
             For Each file As String In myFiles
                 ' Counts the characters after the last dot. With no dot InStrRev gives 0 and the
                 ' whole name is used, e.g. "notes" gives "NOTES Document".
-                Dim dotIndex As Integer = Len(file) - InStrRev(file, ".")
-                Dim myextension As String = Right(file, dotIndex)
+                Dim extensionLength As Integer = Len(file) - InStrRev(file, ".")
+                Dim myextension As String = Right(file, extensionLength)
                 If Len(myLabels) > 0 Then
                     myLabels = myLabels & ","
                 End If
@@ -245,7 +245,6 @@ Public Class HL7_ArgusWeb
                 End If
             End If
         Catch ex As Exception
-            Dim x As String = ex.Message
         End Try
 
         Return isCapable

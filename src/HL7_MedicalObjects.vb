@@ -124,12 +124,11 @@ Public Class HL7_MedicalObjects
         ' Drops the two seconds digits of the offset, leaving sign, hours and minutes.
         zone = Mid(zone, 1, Len(zone) - 2)
 
-        Dim currentTimeInMill = d.ToString("yyyyMMddHHmmss") + zone
+        Dim currentTimeWithZone = d.ToString("yyyyMMddHHmmss") + zone
 
         'Calculate seconds since Epoch
         Dim start As Date = #1/1/1970#
-        Dim sinceEpoch As New TimeSpan
-        sinceEpoch = d - start
+        Dim sinceEpoch As TimeSpan = d - start
         ' TotalSeconds is a Double, and this assignment rounds it to a whole number. The value is
         ' both the MSH-10 control ID and the file name suffix, so a file can be matched to its
         ' message.
@@ -167,7 +166,7 @@ Public Class HL7_MedicalObjects
                         message.SetFieldValue("GUID", MSH, 4, 3)
                         ' The same timestamp is used for MSH-7, OBR-7 and OBR-22, so message and
                         ' observation times always agree.
-                        message.SetFieldValue(currentTimeInMill, MSH, 7, 1)
+                        message.SetFieldValue(currentTimeWithZone, MSH, 7, 1)
                         message.SetFieldValue("ORU", MSH, 9, 1)
                         message.SetFieldValue("R01", MSH, 9, 2)
                         message.SetFieldValue(secSinceEpoch.ToString(), MSH, 10, 1)
@@ -285,7 +284,7 @@ Public Class HL7_MedicalObjects
                         message.SetFieldValue(String.Format("Consultation Note ({0})", client.ClientFirstLastName), OBR, 4, 2)
                         message.SetFieldValue("LN", OBR, 4, 3)
 
-                        message.SetFieldValue(currentTimeInMill, OBR, 7, 1)
+                        message.SetFieldValue(currentTimeWithZone, OBR, 7, 1)
                         message.SetFieldValue(recipient.MedicalObjectsUserID, OBR, 16, 1)
                         message.SetFieldValue(recipient.ReferrerLastName, OBR, 16, 2)
                         message.SetFieldValue(recipient.ReferrerFirstName, OBR, 16, 3)
@@ -301,7 +300,7 @@ Public Class HL7_MedicalObjects
                         message.SetFieldValue("L", OBR, 16, 10)
                         message.SetFieldValue("UPIN", OBR, 16, 13)
 
-                        message.SetFieldValue(currentTimeInMill, OBR, 22, 1)
+                        message.SetFieldValue(currentTimeWithZone, OBR, 22, 1)
 
                         message.SetFieldValue("PHY", OBR, 24, 1)
 

@@ -42,19 +42,19 @@ Public Class HL7_ReferralNet
         Try
 
             Dim myCurrentTimeZone As TimeZone = TimeZone.CurrentTimeZone
-            Dim dtMessageDateTIme As DateTime = Date.Now()
-            Dim DTM As String = Format(dtMessageDateTIme, "yyyyMMdd_HHmmss")
+            Dim dtMessageDateTime As DateTime = Date.Now()
+            Dim DTM As String = Format(dtMessageDateTime, "yyyyMMdd_HHmmss")
             ' The offset is reduced to sign plus hours and minutes. For example, "10:00:00"
             ' becomes "100000", then "+100000", then "+1000". "-05:00:00" keeps its sign and ends
             ' as "-0500".
-            Dim sCurrentTimeAdjustment As String = Replace$(myCurrentTimeZone.GetUtcOffset(dtMessageDateTIme).ToString, ":", "")
+            Dim sCurrentTimeAdjustment As String = Replace$(myCurrentTimeZone.GetUtcOffset(dtMessageDateTime).ToString, ":", "")
 
             If Left(sCurrentTimeAdjustment, 1) <> "-" Then
                 sCurrentTimeAdjustment = "+" & sCurrentTimeAdjustment
             End If
             sCurrentTimeAdjustment = Mid$(sCurrentTimeAdjustment, 1, Len(sCurrentTimeAdjustment) - 2)
 
-            Dim MessageDateTimeNoZone As String = Format(dtMessageDateTIme, "yyyyMMddHHmmss")
+            Dim MessageDateTimeNoZone As String = Format(dtMessageDateTime, "yyyyMMddHHmmss")
             Dim MessageDateTime As String = MessageDateTimeNoZone & sCurrentTimeAdjustment
 
             Dim hl7Registration As EHL7.HL7Vendors = MPLicense.MPLicense.CheckHL7Registration
@@ -235,7 +235,7 @@ Public Class HL7_ReferralNet
     Private Function GetTitle(TitleGUID As Guid) As String
 
         Dim session As New UnitOfWork(XpoDefault.DataLayer)
-        Dim title As myPractice.Data.Titles = session.GetObjectByKey(Of myPractice.Data.Titles)(CType(TitleGUID, Guid))
+        Dim title As myPractice.Data.Titles = session.GetObjectByKey(Of myPractice.Data.Titles)(TitleGUID)
         If Not IsNothing(title) Then Return title.Title
         Return String.Empty
 

@@ -8,8 +8,7 @@ Public Class RNBase
     Private Shared REFERRALNET_USER_PASSWORD As String
     Private Shared CERTIFICATE_THUMBPRINT As String
 
-    Private _xr As System.Xml.XmlTextReader
-    Private _RNAddresses As DataSet '' Holds results when search is done. Contents are the resulting RNAddreses
+    Private _RNAddresses As DataSet '' Holds results when search is done. Contents are the resulting RNAddresses
     Private Shared FIXED_OBJECT_TYPE_ID As String = "urn:uuid:7edca82f-054d-47f2-a032-9b2a5b5186c1"
     Private Shared FIXED_ASSOCIATION_OBJECT_TYPE As String = "urn:oasis:names:tc:ebxml-regrep:ObjectType:RegistryObject:Association"
     Private Shared FIXED_ASSOCIATION_TYPE As String = "urn:oasis:names:tc:ebxml-regrep:AssociationType:HasMember"
@@ -68,7 +67,6 @@ Public Class RNBase
 
         Try
             Dim request As New ReferralNetWS.ProvideAndRegisterDocumentSetRequestType
-            Dim retrieveVersionRequest As New ReferralNetWS.RegistryRequestType
 
             request.SubmitObjectsRequest = New ReferralNetWS.SubmitObjectsRequest
 

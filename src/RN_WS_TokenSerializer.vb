@@ -37,9 +37,7 @@ Class CustomSecurityTokenManager : Inherits ClientCredentialsSecurityTokenManage
     End Sub
     Public Overrides Function CreateSecurityTokenSerializer(ByVal version As System.IdentityModel.Selectors.SecurityTokenVersion) As System.IdentityModel.Selectors.SecurityTokenSerializer
         ' The version argument is ignored; tokens always serialize as WS-Security 1.1.
-        Dim cserializer As New CustomTokenSerializer(System.ServiceModel.Security.SecurityVersion.WSSecurity11)
-
-        Return cserializer
+        Return New CustomTokenSerializer(System.ServiceModel.Security.SecurityVersion.WSSecurity11)
     End Function
 End Class
 
